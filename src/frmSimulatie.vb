@@ -51,6 +51,7 @@ Public Class frmSimulatie
         g.DrawEllipse(myPen, Xpart, Ypart, 1, 1)
         grid(Xpart, Ypart) = True
         Xpos = 0
+        counter = 0
         Do
 
             ' generate pos of particle
@@ -114,8 +115,8 @@ Public Class frmSimulatie
                 ' Leaving at the border keeps every ±1 neighbour index within 0..640 and 0..400.
                 If Xpart = 0 Or Xpart = 640 Or (Ypart = 0 Or Ypart = 400) Then Exit While
             End While
-            ' Walkers that reach the border are counted too; the field-level counter keeps its
-            ' total across Start presses.
+            ' Walkers that reach the border are counted too; the counter starts at 0 on each
+            ' Start press.
             counter += 1
 
             ' display particles processed
@@ -129,6 +130,11 @@ Public Class frmSimulatie
             ' run untill max particles are processed
 
         Loop Until counter >= counterMax
+        g.Dispose()
+        myPen.Dispose()
+        roodPen.Dispose()
+        cvxPen.Dispose()
+        wijs.Dispose()
 
     End Sub
 
@@ -139,7 +145,8 @@ Public Class frmSimulatie
     End Sub
 
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
-        ' CInt throws on empty or non-numeric text.
+        ' CInt throws on empty or non-numeric text, so such text starts no run.
+        If Not IsNumeric(txtMaxCounter.Text) Then Exit Sub
         Call DLASimulation(Me, CInt(txtMaxCounter.Text))
 
     End Sub

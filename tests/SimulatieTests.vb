@@ -21,16 +21,17 @@ Public Class SimulatieTests
                 Assert.Equal(Color.Black.ToArgb(), shot.GetPixel(320, 200).ToArgb())
             End Using
 
+            frm.Controls("txtMaxCounter").Text = "5"
             CType(frm.Controls("btnStart"), Button).PerformClick()
-            Assert.Equal("41", frm.Controls("lblCounter").Text)
+            Assert.Equal("5", frm.Controls("lblCounter").Text)
         End Using
         Application.DoEvents()
     End Sub
 
     <Fact>
-    Public Sub StartWithEmptyFieldThrows()
+    Public Sub StartWithEmptyFieldStartsNoRun()
         Using frm = ShownForm()
-            Assert.Throws(Of InvalidCastException)(Sub() CType(frm.Controls("btnStart"), Button).PerformClick())
+            CType(frm.Controls("btnStart"), Button).PerformClick()
             Assert.Equal("Teller", frm.Controls("lblCounter").Text)
         End Using
         Application.DoEvents()
@@ -38,6 +39,8 @@ Public Class SimulatieTests
 
     <Fact>
     Public Sub QuitEndsTheProgram()
+        ' Let windows that a failed test left behind go, or xdotool may find their Quit button.
+        Application.DoEvents()
         Using app = Process.Start("mono", """" & GetType(frmSimulatie).Assembly.Location & """"),
               quit = Process.Start("xdotool", "search --sync --name ^Quit$ mousemove --window %1 5 5 click 1")
             Assert.True(quit.WaitForExit(30000))
