@@ -9,7 +9,7 @@ Public Class SimulatieTests
     End Function
 
     <Fact>
-    Public Sub StartDrawsBorderAndSeedAndCountsOn()
+    Public Sub StartDrawsBorderAndSeedAndCountsEachRunFromZero()
         Using frm = ShownForm()
             frm.Controls("txtMaxCounter").Text = "40"
             CType(frm.Controls("btnStart"), Button).PerformClick()
