@@ -10,13 +10,13 @@ Public Class frmSimulatie
         Dim Ypos As Short, myPen As Pen
         Dim Check As Boolean, randomDir As Integer
         Dim roodPen As Pen, grid(640, 400) As Boolean
-        Dim wijs As Pen
+        Dim blauwPen As Pen
         Dim Xpart As Integer, Ypart As Integer
         g = frmTst.CreateGraphics()
         myPen = New Pen(Color.Black, 1)
         roodPen = New Pen(Color.Red, 1)
-        Dim cvxPen = New Pen(Color.White, 1)
-        wijs = New Pen(Color.Blue, 1)
+        Dim witPen = New Pen(Color.White, 1)
+        blauwPen = New Pen(Color.Blue, 1)
         For Xpos = 0 To 640
             For Ypos = 0 To 400
                 grid(Xpos, Ypos) = False
@@ -25,21 +25,21 @@ Public Class frmSimulatie
 
         ' draw border
 
-        g.DrawLine(wijs, 0, 0, 640, 0)
+        g.DrawLine(blauwPen, 0, 0, 640, 0)
         ' Border cells count as occupied, so a walker next to the border sticks there as it would
         ' to the cluster.
         For Xpos = 0 To 640
             grid(Xpos, 0) = True
         Next
-        g.DrawLine(wijs, 640, 0, 640, 400)
+        g.DrawLine(blauwPen, 640, 0, 640, 400)
         For Ypos = 0 To 400
             grid(640, Ypos) = True
         Next
-        g.DrawLine(wijs, 640, 400, 0, 400)
+        g.DrawLine(blauwPen, 640, 400, 0, 400)
         For Xpos = 0 To 640
             grid(Xpos, 400) = True
         Next
-        g.DrawLine(wijs, 0, 400, 0, 0)
+        g.DrawLine(blauwPen, 0, 400, 0, 0)
         For Ypos = 0 To 400
             grid(0, Ypos) = True
         Next
@@ -133,8 +133,8 @@ Public Class frmSimulatie
         g.Dispose()
         myPen.Dispose()
         roodPen.Dispose()
-        cvxPen.Dispose()
-        wijs.Dispose()
+        witPen.Dispose()
+        blauwPen.Dispose()
 
     End Sub
 
