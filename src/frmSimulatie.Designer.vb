@@ -26,9 +26,9 @@ Partial Class frmSimulatie
         Me.btnStart = New System.Windows.Forms.Button
         Me.lblCounter = New System.Windows.Forms.Label
         Me.txtMaxCounter = New System.Windows.Forms.TextBox
-        Me.txtCounterMax = New System.Windows.Forms.Label
-        Me.txtCounter = New System.Windows.Forms.Label
-        Me.txtInstruction = New System.Windows.Forms.Label
+        Me.lblCounterMax = New System.Windows.Forms.Label
+        Me.lblCounterCaption = New System.Windows.Forms.Label
+        Me.lblInstruction = New System.Windows.Forms.Label
         Me.SuspendLayout()
         '
         'btnQuit
@@ -66,32 +66,32 @@ Partial Class frmSimulatie
         Me.txtMaxCounter.Size = New System.Drawing.Size(101, 20)
         Me.txtMaxCounter.TabIndex = 3
         '
-        'txtCounterMax
+        'lblCounterMax
         '
-        Me.txtCounterMax.AutoSize = True
-        Me.txtCounterMax.Location = New System.Drawing.Point(13, 448)
-        Me.txtCounterMax.Name = "txtCounterMax"
-        Me.txtCounterMax.Size = New System.Drawing.Size(143, 13)
-        Me.txtCounterMax.TabIndex = 2
-        Me.txtCounterMax.Text = "Geef aantal deeltjes (> 1000)"
+        Me.lblCounterMax.AutoSize = True
+        Me.lblCounterMax.Location = New System.Drawing.Point(13, 448)
+        Me.lblCounterMax.Name = "lblCounterMax"
+        Me.lblCounterMax.Size = New System.Drawing.Size(143, 13)
+        Me.lblCounterMax.TabIndex = 2
+        Me.lblCounterMax.Text = "Geef aantal deeltjes (> 1000)"
         '
-        'txtCounter
+        'lblCounterCaption
         '
-        Me.txtCounter.AutoSize = True
-        Me.txtCounter.Location = New System.Drawing.Point(36, 421)
-        Me.txtCounter.Name = "txtCounter"
-        Me.txtCounter.Size = New System.Drawing.Size(120, 13)
-        Me.txtCounter.TabIndex = 4
-        Me.txtCounter.Text = "Aantal deeltjes verwerkt"
+        Me.lblCounterCaption.AutoSize = True
+        Me.lblCounterCaption.Location = New System.Drawing.Point(36, 421)
+        Me.lblCounterCaption.Name = "lblCounterCaption"
+        Me.lblCounterCaption.Size = New System.Drawing.Size(120, 13)
+        Me.lblCounterCaption.TabIndex = 4
+        Me.lblCounterCaption.Text = "Aantal deeltjes verwerkt"
         '
-        'txtInstruction
+        'lblInstruction
         '
-        Me.txtInstruction.AutoSize = True
-        Me.txtInstruction.Location = New System.Drawing.Point(351, 448)
-        Me.txtInstruction.Name = "txtInstruction"
-        Me.txtInstruction.Size = New System.Drawing.Size(123, 13)
-        Me.txtInstruction.TabIndex = 5
-        Me.txtInstruction.Text = "Druk vervolgens op start"
+        Me.lblInstruction.AutoSize = True
+        Me.lblInstruction.Location = New System.Drawing.Point(351, 448)
+        Me.lblInstruction.Name = "lblInstruction"
+        Me.lblInstruction.Size = New System.Drawing.Size(123, 13)
+        Me.lblInstruction.TabIndex = 5
+        Me.lblInstruction.Text = "Druk vervolgens op start"
         '
         'frmSimulatie
         '
@@ -99,10 +99,10 @@ Partial Class frmSimulatie
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(792, 566)
-        Me.Controls.Add(Me.txtInstruction)
-        Me.Controls.Add(Me.txtCounter)
+        Me.Controls.Add(Me.lblInstruction)
+        Me.Controls.Add(Me.lblCounterCaption)
         Me.Controls.Add(Me.txtMaxCounter)
-        Me.Controls.Add(Me.txtCounterMax)
+        Me.Controls.Add(Me.lblCounterMax)
         Me.Controls.Add(Me.lblCounter)
         Me.Controls.Add(Me.btnStart)
         Me.Controls.Add(Me.btnQuit)
@@ -116,8 +116,8 @@ Partial Class frmSimulatie
     Friend WithEvents btnStart As System.Windows.Forms.Button
     Friend WithEvents lblCounter As System.Windows.Forms.Label
     Friend WithEvents txtMaxCounter As System.Windows.Forms.TextBox
-    Friend WithEvents txtCounterMax As System.Windows.Forms.Label
-    Friend WithEvents txtCounter As System.Windows.Forms.Label
-    Friend WithEvents txtInstruction As System.Windows.Forms.Label
+    Friend WithEvents lblCounterMax As System.Windows.Forms.Label
+    Friend WithEvents lblCounterCaption As System.Windows.Forms.Label
+    Friend WithEvents lblInstruction As System.Windows.Forms.Label
 
 End Class
