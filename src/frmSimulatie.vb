@@ -1,7 +1,3 @@
-Imports System.Drawing.Graphics
-Imports System.Drawing.Pen
-
-
 Public Class frmSimulatie
     Dim counter As Integer
 
